@@ -18,6 +18,20 @@ Module General
     Public DisplayTimerTickCalc As Double
     Public Determinant As Double    'our result
     Public Limit As Double          'will hold our value for how much percent diff
+    Public arrCommand() As Byte     'the 10 byte request we send to the node
+    Public BaseStationACK As Double 'reply byte 0, the base station ACK
+    Public SOP As Double            'start of packet
+    Public DeliveryFlags As Double  'delivery flags
+    Public AppDataType As Double    'app data type
+    Public NodeAddress As Double    'node address the reply came from
+    Public ReplyLength As Double    'reply length
+    Public ExtraByte As Double      'extra byte, not used
+    Public Command As Double        'command byte echoed back
+    Public Roll As Double           'roll in degrees
+    Public Pitch As Double          'pitch in degrees
+    Public Yaw As Double            'yaw in degrees
+    Public LQI As Double            'link quality
+    Public RSSI As Double           'signal strength
     ''' <summary>
     ''' Reads four bytes from byteStart, highest first; arrBytes must reach byteStart + 3 or this
     ''' throws.
