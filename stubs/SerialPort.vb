@@ -53,6 +53,12 @@ Namespace Global.System.IO.Ports
             End SyncLock
         End Sub
 
+        Public Sub DiscardInBuffer()
+            SyncLock Pending
+                Pending.Clear()
+            End SyncLock
+        End Sub
+
         Public Function Read(ByVal buffer() As Byte, ByVal offset As Integer, ByVal count As Integer) As Integer
             SyncLock Pending
                 count = Math.Min(count, Pending.Count)

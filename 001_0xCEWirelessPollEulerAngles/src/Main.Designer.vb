@@ -27,6 +27,7 @@ Partial Class Main
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SerialPort1 = New System.IO.Ports.SerialPort(Me.components)
+        Me.tmrResend = New System.Windows.Forms.Timer(Me.components)
         Me.grpTime = New System.Windows.Forms.GroupBox
         Me.txtElapsed = New System.Windows.Forms.TextBox
         Me.grpData = New System.Windows.Forms.GroupBox
@@ -118,6 +119,10 @@ Partial Class Main
         'SerialPort1
         '
         Me.SerialPort1.BaudRate = 115200
+        '
+        'tmrResend
+        '
+        Me.tmrResend.Interval = 1000
         '
         'grpTime
         '
@@ -604,6 +609,7 @@ Partial Class Main
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SerialPort1 As System.IO.Ports.SerialPort
+    Friend WithEvents tmrResend As System.Windows.Forms.Timer
     Friend WithEvents grpTime As System.Windows.Forms.GroupBox
     Friend WithEvents txtElapsed As System.Windows.Forms.TextBox
     Friend WithEvents grpData As System.Windows.Forms.GroupBox

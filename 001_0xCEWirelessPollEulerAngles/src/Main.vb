@@ -11,8 +11,8 @@ Public Class Main
             cmbCommPort.Items.Add(Trim(Str(i)))
         Next i
 
-        ' DataReceived runs on a worker thread and writes to controls directly. This turns off the
-        ' cross-thread check so those writes don't throw.
+        ' DataReceived runs on a worker thread and hands itself to the UI thread before it writes
+        ' to controls. This also turns off the cross-thread check.
         CheckForIllegalCrossThreadCalls = False
         CheckForIllegalCrossThreadCalls = False
         CheckForIllegalCrossThreadCalls = False
@@ -98,8 +98,10 @@ Public Class Main
             arrCommand(9) = x Mod 256  'CK low
 
             SerialPort1.Write(arrCommand, 0, 10)
+            tmrResend.Start()
 
         ElseIf SampleToolStripMenuItem.Checked = True Then
+            tmrResend.Stop()
             SerialPort1.Close()
             ReportEvent("Sampling stopped")
             SampleToolStripMenuItem.Checked = False
@@ -204,10 +206,17 @@ DataBad:
     ''' </summary>
     Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         On Error GoTo DataBad
+        If InvokeRequired Then
+            BeginInvoke(New System.IO.Ports.SerialDataReceivedEventHandler(AddressOf SerialPort1_DataReceived), sender, e)
+            Exit Sub
+        End If
 
         If SerialPort1.BytesToRead = 0 Then
             Exit Sub
         End If
+        ' A reply came, so the resend timer counts again from here.
+        tmrResend.Stop()
+        tmrResend.Start()
 
         'DIM ARRBYTES (custom size, only important if name = arrBytes)
         UpperLimitOfArray = SerialPort1.BytesToRead - 1
@@ -216,8 +225,8 @@ DataBad:
         'READ DATA FROM SERIAL BUFFER 
         'arrBytes = Input array of bytes 
         '0        = Start at zero 
-        'BytesToRead = The actual amount of bytes to read.
-        SerialPort1.Read(arrBytes, 0, SerialPort1.BytesToRead)
+        'UpperLimitOfArray + 1 = The amount of bytes the array was sized for.
+        SerialPort1.Read(arrBytes, 0, UpperLimitOfArray + 1)
 
         'If we have nothing then send the request again
         If UBound(arrBytes) = -1 Then
@@ -227,7 +236,7 @@ DataBad:
         End If
 
         'IF WE HAVE BYTES NOT AS EXPECTED, RESEND REQUEST
-        If Not (UBound(arrBytes) = 28) And Not (arrBytes(0) = 170) And Not (arrBytes(1) = 170) Then
+        If Not (UBound(arrBytes) = 28) OrElse Not (arrBytes(0) = 170) And Not (arrBytes(1) = 170) Then
             lblCheckSum.ForeColor = Color.Red
             SerialPort1.Write(arrCommand, 0, 10)
             Exit Sub
@@ -268,11 +277,27 @@ DataBad:
         SerialPort1.Write(arrCommand, 0, 10)
         Exit Sub
 
-' Closing the port sends no further request, which ends polling.
+' Closing the port sends no further request, which ends polling; sampling is stopped and reported.
 DataBad:
         If SerialPort1.IsOpen = True Then
+            ReportEvent("Sampling errored: " & Err.Description)
             SerialPort1.Close()
+            SampleToolStripMenuItem_Click(Nothing, Nothing)
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' No full reply came within the interval: what part of one arrived is dropped and the request
+    ''' is sent again.
+    ''' </summary>
+    Private Sub tmrResend_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrResend.Tick
+        On Error GoTo ResendError
+        SerialPort1.DiscardInBuffer()
+        SerialPort1.Write(arrCommand, 0, 10)
+        Exit Sub
+ResendError:
+        ReportEvent("Sampling errored: " & Err.Description)
+        SampleToolStripMenuItem_Click(Nothing, Nothing)
     End Sub
 End Class

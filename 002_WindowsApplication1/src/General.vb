@@ -44,7 +44,8 @@ Module General
       arrBytes(byteStart + 2) * 256 + arrBytes(byteStart + 3)
         ' A raw count of 19660800 gives 1.0 and 39321600 gives 2.0.
         Totals = Totals / 19660800
-        Dim f As Double = 217.999999949137
+        ' The four-byte count wraps at 2^32, which is this many scaled units.
+        Dim f As Double = 4294967296 / 19660800
         If Totals < 0 Then
             Totals = Math.Round(Totals + f, 2)
         End If

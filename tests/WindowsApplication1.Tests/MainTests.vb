@@ -53,6 +53,11 @@ Public Class MainTests
         Assert.True(WaitFor(Function() Val(Form.txtElapsed.Text) > elapsed))
         Assert.Equal(Color.Green, Form.lblCheckSum.ForeColor)
 
+        ' A lost reply: the request is sent again once no reply has come in time.
+        Form.SerialPort1.DiscardInBuffer()
+        elapsed = Val(Form.txtElapsed.Text)
+        Assert.True(WaitFor(Function() Val(Form.txtElapsed.Text) > elapsed))
+
         Form.SampleToolStripMenuItem.PerformClick()
         Threading.Thread.Sleep(100)
         Assert.Equal("28.6", Form.txtRoll.Text)
@@ -109,6 +114,6 @@ Public Class MainTests
 
         arrBytes = New Byte() {0, 0, 0, 0, 0}    ' the clock wrapped
         TimerTickCalc(1)
-        Assert.Equal(Math.Round(1 + 217.999999949137 - 2, 2), ElapsedTime)
+        Assert.Equal(Math.Round(1 + 4294967296 / 19660800 - 2, 2), ElapsedTime)
     End Sub
 End Class
