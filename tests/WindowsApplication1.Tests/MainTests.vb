@@ -59,7 +59,6 @@ Public Class MainTests
         Assert.True(WaitFor(Function() Val(Form.txtElapsed.Text) > elapsed))
 
         Form.SampleToolStripMenuItem.PerformClick()
-        Threading.Thread.Sleep(100)
         Assert.Equal("28.6", Form.txtRoll.Text)
         Assert.Equal("-14.3", Form.txtPitch.Text)
         Assert.Equal("57.3", Form.txtYaw.Text)
