@@ -14,22 +14,6 @@ Public Class Main
         ' DataReceived runs on a worker thread and hands itself to the UI thread before it writes
         ' to controls. This also turns off the cross-thread check.
         CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
-        CheckForIllegalCrossThreadCalls = False
     End Sub
 
     Private Sub SampleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SampleToolStripMenuItem.Click
