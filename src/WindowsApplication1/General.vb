@@ -45,9 +45,9 @@ Module General
         ' A raw count of 19660800 gives 1.0 and 39321600 gives 2.0.
         Totals = Totals / 19660800
         ' The four-byte count wraps at 2^32, which is this many scaled units.
-        Dim f As Double = 4294967296 / 19660800
+        Dim WrapPeriod As Double = 4294967296 / 19660800
         If Totals < 0 Then
-            Totals = Math.Round(Totals + f, 2)
+            Totals = Math.Round(Totals + WrapPeriod, 2)
         End If
         'update the elapsed time
         'first time through
@@ -55,7 +55,7 @@ Module General
             ' The first reading only seeds PreviousTime, so nothing is added to ElapsedTime yet.
             flgFirstPass = True
         ElseIf Totals - PreviousTime < 0 Then
-            ElapsedTime = ElapsedTime + (Totals + f - PreviousTime)
+            ElapsedTime = ElapsedTime + (Totals + WrapPeriod - PreviousTime)
         Else
             ElapsedTime = ElapsedTime + (Totals - PreviousTime)
         End If
