@@ -153,7 +153,7 @@ SamplingError:
             ' Bytes 9 to 12 hold roll big-endian. Reversing them lets BitConverter decode the
             ' float on a little-endian machine.
             Roll = BitConverter.ToSingle(arrTemp, 0)
-            Roll = Roll * 57.295827908797776 ' convert to degrees
+            Roll = Roll * (180 / 3.14159) ' convert to degrees
             ' For example, 0.5 rad becomes 28.6478 degrees and shows as 28.6.
             Roll = System.Math.Round(Roll, 1)
 
@@ -162,7 +162,7 @@ SamplingError:
             arrTemp(2) = arrBytes(14)
             arrTemp(3) = arrBytes(13)
             Pitch = BitConverter.ToSingle(arrTemp, 0)
-            Pitch = Pitch * 57.295827908797776 ' convert to degrees
+            Pitch = Pitch * (180 / 3.14159) ' convert to degrees
             Pitch = System.Math.Round(Pitch, 1)
 
             arrTemp(0) = arrBytes(20)
@@ -170,7 +170,7 @@ SamplingError:
             arrTemp(2) = arrBytes(18)
             arrTemp(3) = arrBytes(17)
             Yaw = BitConverter.ToSingle(arrTemp, 0)
-            Yaw = Yaw * 57.295827908797776 ' convert to degrees
+            Yaw = Yaw * (180 / 3.14159) ' convert to degrees
             Yaw = System.Math.Round(Yaw, 1)
 
             TimerTick = TimerTickCalc(21)
