@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports System.Windows.Forms
 
 ' Module General is shared state, so the tests run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
